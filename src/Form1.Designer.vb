@@ -33,7 +33,7 @@ Partial Class Form1
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.ComboBox_System = New System.Windows.Forms.ComboBox()
-        Me.ComboBox_Funktion = New System.Windows.Forms.ComboBox()
+        Me.ComboBox_Farbe = New System.Windows.Forms.ComboBox()
         Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -130,15 +130,15 @@ Partial Class Form1
         Me.ComboBox_System.Size = New System.Drawing.Size(85, 21)
         Me.ComboBox_System.TabIndex = 8
         '
-        'ComboBox_Funktion
+        'ComboBox_Farbe
         '
-        Me.ComboBox_Funktion.Enabled = False
-        Me.ComboBox_Funktion.FormattingEnabled = True
-        Me.ComboBox_Funktion.Items.AddRange(New Object() {"", "Blau", "Rot", "Grün", "Hell Blau", "Gelb", "Violett", "Weiß"})
-        Me.ComboBox_Funktion.Location = New System.Drawing.Point(133, 246)
-        Me.ComboBox_Funktion.Name = "ComboBox_Funktion"
-        Me.ComboBox_Funktion.Size = New System.Drawing.Size(71, 21)
-        Me.ComboBox_Funktion.TabIndex = 9
+        Me.ComboBox_Farbe.Enabled = False
+        Me.ComboBox_Farbe.FormattingEnabled = True
+        Me.ComboBox_Farbe.Items.AddRange(New Object() {"", "Blau", "Rot", "Grün", "Hell Blau", "Gelb", "Violett", "Weiß"})
+        Me.ComboBox_Farbe.Location = New System.Drawing.Point(133, 246)
+        Me.ComboBox_Farbe.Name = "ComboBox_Farbe"
+        Me.ComboBox_Farbe.Size = New System.Drawing.Size(71, 21)
+        Me.ComboBox_Farbe.TabIndex = 9
         '
         'SerialPort1
         '
@@ -212,7 +212,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.ComboBox_Funktion)
+        Me.Controls.Add(Me.ComboBox_Farbe)
         Me.Controls.Add(Me.ComboBox_System)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox1)
@@ -239,7 +239,7 @@ Partial Class Form1
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents ComboBox_System As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox_Funktion As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Farbe As System.Windows.Forms.ComboBox
     Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

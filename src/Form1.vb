@@ -33,7 +33,7 @@ Public Class Form1
             TextBox2.Enabled = True
             ' Farbe_Button is not enabled here. It waits for a mode selection in ComboBox_System.
             ComboBox_System.Enabled = True
-            ComboBox_Funktion.Enabled = True
+            ComboBox_Farbe.Enabled = True
 
         Catch ex As Exception
             MsgBox("Comport nicht Offen!")
@@ -75,150 +75,150 @@ Public Class Form1
     ''' <summary>
     ''' Each command is "#", a mode digit, a colour digit and a carriage return. Mode digits are
     ''' System 1, Werbung 2, USB-Alarm 3 and Daten-Flashen 4. Colour digits follow the
-    ''' ComboBox_Funktion list, from Blau 1 to Weiß 7. For example, Werbung with Gelb sends "#25".
+    ''' ComboBox_Farbe list, from Blau 1 to Weiß 7. For example, Werbung with Gelb sends "#25".
     ''' If no pair matches, for instance when the colour is empty, nothing is written and the port
     ''' stays open.
     ''' </summary>
     Private Sub Farbe_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Farbe_Button.Click
-        'Doing all the Funktion. Options with the comboboxes funktion and system 
-        If ComboBox_Funktion.Text = "Blau" And ComboBox_System.Text = "System" Then
+        'Doing all the Funktion. Options with the comboboxes farbe and system 
+        If ComboBox_Farbe.Text = "Blau" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#11" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Rot" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Rot" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#12" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Grün" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Grün" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#13" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Hell Blau" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Hell Blau" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#14" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Gelb" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Gelb" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#15" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Violett" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Violett" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#16" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Weiß" And ComboBox_System.Text = "System" Then
+        If ComboBox_Farbe.Text = "Weiß" And ComboBox_System.Text = "System" Then
             SerialPort1.Write("#17" & vbCr)
             Zeit()
         End If
 
         '2-----------------------------------------------------------------------
-        If ComboBox_Funktion.Text = "Blau" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Blau" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#21" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Rot" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Rot" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#22" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Grün" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Grün" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#23" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Hell Blau" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Hell Blau" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#24" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Gelb" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Gelb" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#25" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Violett" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Violett" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#26" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Weiß" And ComboBox_System.Text = "Werbung" Then
+        If ComboBox_Farbe.Text = "Weiß" And ComboBox_System.Text = "Werbung" Then
             SerialPort1.Write("#27" & vbCr)
             Zeit()
         End If
 
         '3 -----------------------------------------------------------------------
-        If ComboBox_Funktion.Text = "Blau" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Blau" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#41" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Rot" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Rot" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#42" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Grün" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Grün" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#43" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Hell Blau" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Hell Blau" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#44" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Gelb" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Gelb" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#45" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Violett" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Violett" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#46" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Weiß" And ComboBox_System.Text = "Daten-Flashen" Then
+        If ComboBox_Farbe.Text = "Weiß" And ComboBox_System.Text = "Daten-Flashen" Then
             SerialPort1.Write("#47" & vbCr)
             Zeit()
         End If
         '4-----------------------------------------------------------------------
-        If ComboBox_Funktion.Text = "Blau" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Blau" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#31" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Rot" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Rot" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#32" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Grün" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Grün" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#33" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Hell Blau" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Hell Blau" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#34" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Gelb" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Gelb" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#35" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Violett" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Violett" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#36" & vbCr)
             Zeit()
         End If
 
-        If ComboBox_Funktion.Text = "Weiß" And ComboBox_System.Text = "USB-Alarm" Then
+        If ComboBox_Farbe.Text = "Weiß" And ComboBox_System.Text = "USB-Alarm" Then
             SerialPort1.Write("#37" & vbCr)
             Zeit()
         End If
@@ -245,7 +245,7 @@ Public Class Form1
         Farbe_Button.Enabled = False
         ComboBox_System.Enabled = False
         ComboBox_System.Text = Nothing
-        ComboBox_Funktion.Enabled = False
+        ComboBox_Farbe.Enabled = False
 
     End Sub
 

@@ -50,7 +50,7 @@ Public Class Form1Tests
         Assert.True(f.SerialPort1.IsOpen)
         Assert.Equal(4800, f.SerialPort1.BaudRate)
         Assert.False(f.Verbinden_Button.Enabled)
-        For Each c As Control In {f.TextBox1, f.TextBox2, f.Zeile1_Button, f.Zeile2_Button, f.ComboBox_System, f.ComboBox_Funktion}
+        For Each c As Control In {f.TextBox1, f.TextBox2, f.Zeile1_Button, f.Zeile2_Button, f.ComboBox_System, f.ComboBox_Farbe}
             Assert.True(c.Enabled, c.Name)
         Next
         Assert.False(f.Farbe_Button.Enabled)
@@ -85,7 +85,7 @@ Public Class Form1Tests
         f.ComboBox_System.SelectedIndex = 0
         Assert.False(f.Farbe_Button.Enabled)
         f.ComboBox_System.SelectedItem = "Werbung"
-        f.ComboBox_Funktion.SelectedItem = "Gelb"
+        f.ComboBox_Farbe.SelectedItem = "Gelb"
         f.Farbe_Button.PerformClick()
         Assert.Equal("#25" & vbCr, Received())
         Assert.False(f.SerialPort1.IsOpen)
